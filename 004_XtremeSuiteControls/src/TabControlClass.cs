@@ -1,0 +1,69 @@
+namespace XtremeSuiteControls {
+    using System;
+    using System.Reflection;
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+    
+    
+    [ComImport()]
+    [Guid("62C624CE-DFD9-4DAA-B0F1-CFAC7D5F1820")]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl)]
+    [ClassInterface(ClassInterfaceType.None)]
+    [ComSourceInterfaces("XtremeSuiteControls._DTabControlEvents\0\0")]
+    [DefaultMember("Item")]
+    public class TabControlClass : _DTabControl, TabControl, _DTabControlEvents_Event {
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(1)]
+        [return: MarshalAs(UnmanagedType.Interface)]
+        public virtual extern TabControlItem InsertItem(
+                        int Index, 
+                        [MarshalAs(UnmanagedType.BStr)] string Caption, 
+                        [ComAliasName("stdole.OLE_HANDLE")] int Child, 
+                        int Image);
+        
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(3)]
+        public virtual extern void SetImageList(
+                        [MarshalAs(UnmanagedType.IDispatch)] object ImageList);
+        
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(4)]
+        public virtual extern void RemoveItem(
+                        int Index);
+        
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(0)]
+        [return: MarshalAs(UnmanagedType.Interface)]
+        public virtual extern TabControlItem Item(
+                        int Index);
+        
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(6)]
+        public virtual extern void RemoveAll();
+        
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(9)]
+        [return: MarshalAs(UnmanagedType.Interface)]
+        public virtual extern TabControlItem HitTest(
+                        int x, 
+                        int y);
+        
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(13)]
+        public virtual extern void ShowNavigateButton(
+                        XTPTabNavigateButton Button, 
+                        XTPTabNavigateButtonFlags Flags);
+        
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(15)]
+        public virtual extern void GetClientRect(
+                        out int Left, 
+                        out int Top, 
+                        out int Right, 
+                        out int Bottom);
+        
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(-552)]
+        public virtual extern void AboutBox();
+    }
+}

@@ -1,0 +1,12 @@
+namespace XtremeSuiteControls {
+    using System;
+    using System.Runtime.InteropServices;
+    
+    [Guid("789FC7D4-A6AC-46F6-A791-69522EC9F482")]
+    public enum XTPPopupState {
+        xtpPopupStateClosed,
+        xtpPopupStateExpanding,
+        xtpPopupStateShow,
+        xtpPopupStateCollapsing
+    }
+}

@@ -1,0 +1,14 @@
+namespace XtremeSuiteControls {
+    using System;
+    using System.Runtime.InteropServices;
+    
+    [Guid("BCAAC7D4-A6AC-46F6-A791-69522EC9F482")]
+    public enum XTPTabLayoutStyle {
+        xtpTabLayoutAutoSize,
+        xtpTabLayoutSizeToFit,
+        xtpTabLayoutFixed,
+        xtpTabLayoutCompressed,
+        xtpTabLayoutMultiRow,
+        xtpTabLayoutRotated
+    }
+}

@@ -1,0 +1,11 @@
+namespace XtremeSuiteControls {
+    using System;
+    using System.Runtime.InteropServices;
+    
+    [Guid("98ABC7D4-A6AC-46F6-A791-69522EC9F482")]
+    public enum XTPTabToolTipBehaviour {
+        xtpTabToolTipNever,
+        xtpTabToolTipAlways,
+        xtpTabToolTipShrinkedOnly
+    }
+}

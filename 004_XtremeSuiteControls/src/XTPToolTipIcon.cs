@@ -1,0 +1,12 @@
+namespace XtremeSuiteControls {
+    using System;
+    using System.Runtime.InteropServices;
+    
+    [Guid("1348923A-5DA5-48E6-AA90-433DF9926E69")]
+    public enum XTPToolTipIcon {
+        xtpToolTipIconNone,
+        xtpToolTipIconInfo,
+        xtpToolTipIconWarning,
+        xtpToolTipIconError
+    }
+}

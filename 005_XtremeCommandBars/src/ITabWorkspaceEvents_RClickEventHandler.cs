@@ -1,0 +1,9 @@
+using System.Runtime.InteropServices;
+using System.Runtime.CompilerServices;
+
+namespace XtremeCommandBars
+{
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
+	[ComVisible(false)]
+	public delegate void ITabWorkspaceEvents_RClickEventHandler([MarshalAs(UnmanagedType.Interface)] TabControlItem Item);
+}

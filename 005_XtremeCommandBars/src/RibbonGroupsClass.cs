@@ -1,0 +1,26 @@
+namespace XtremeCommandBars
+{
+    using System;
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+    using System.Collections;
+    
+
+
+    [ComImport, Guid("A111E32A-73F4-4849-A08C-8A64228AA2E3"), ClassInterface(ClassInterfaceType.None)]
+    public class RibbonGroupsClass : IRibbonGroups, RibbonGroups, IEnumerable {
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(100)]
+        [return: MarshalAs(UnmanagedType.Interface)]
+        public virtual extern  RibbonGroup InsertGroup(int Index, [MarshalAs(UnmanagedType.BStr)] string Caption, int Id);
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 1), DispId(-4)]
+        [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=1.0.5000.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
+        public virtual extern  IEnumerator GetEnumerator();
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(102)]
+        [return: MarshalAs(UnmanagedType.Interface)]
+        public virtual extern  RibbonGroup AddGroup([MarshalAs(UnmanagedType.BStr)] string Caption, int Id);
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(103)]
+        public virtual extern  void RemoveGroup(int Index);
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(104)]
+        public virtual extern  void RemoveAll();
+    }
+}

@@ -1,0 +1,46 @@
+using System;
+using System.Runtime.InteropServices;
+using System.Reflection;
+
+namespace XtremePropertyGrid
+{
+	/// <summary>
+	/// Property Grid Item
+	/// </summary>
+	[ComImport]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+	[Guid("123D39EA-6750-4257-A80A-A33F44022395")]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[DefaultMember("Value")]
+	public interface IPropertyGridItemBool
+	{
+		[DispId(100)]
+		[return: MarshalAs(UnmanagedType.Interface)]
+		PropertyGridItem AddChildItem(
+			[In] PropertyItemType Type,
+			[In, MarshalAs(UnmanagedType.BStr)] string Title,
+			[In, Optional, MarshalAs(UnmanagedType.Struct)] object Value);
+		[DispId(102)]
+		[return: MarshalAs(UnmanagedType.Interface)]
+		PropertyGridItem AddChildItemBinded(
+			[In] PropertyItemType Type,
+			[In, MarshalAs(UnmanagedType.IDispatch)] object Handler,
+			[In, MarshalAs(UnmanagedType.BStr)] string Property);
+		[DispId(103)]
+		void SetMask(
+			[In, MarshalAs(UnmanagedType.BStr)] string Mask,
+			[In, MarshalAs(UnmanagedType.BStr)] string Literal,
+			[In, Optional, MarshalAs(UnmanagedType.Struct)] object Prompt);
+		[DispId(105)]
+		[return: MarshalAs(UnmanagedType.Interface)]
+		PropertyGridItem InsertChildItem(
+			[In] int Index,
+			[In] PropertyItemType Type,
+			[In, MarshalAs(UnmanagedType.BStr)] string Title,
+			[In, MarshalAs(UnmanagedType.Struct)] object Value);
+		[DispId(106)]
+		void Remove();
+		[DispId(112)]
+		void EnsureVisible();
+	}
+}

@@ -318,7 +318,7 @@ namespace AxXtremeSuiteControls
 			top = 0;
 			right = 0;
 			bottom = 0;
-			ocx.GetClientRect(ref left, ref top, ref right, ref bottom);
+			ocx.GetClientRect(out left, out top, out right, out bottom);
 		}
 
 		public virtual void ShowNavigateButton(XtremeSuiteControls.XTPTabNavigateButton button, XtremeSuiteControls.XTPTabNavigateButtonFlags flags)

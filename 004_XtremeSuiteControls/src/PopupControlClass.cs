@@ -58,5 +58,9 @@ namespace XtremeSuiteControls {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         [DispId(-552)]
         public virtual extern void AboutBox();
+        
+        public virtual extern event _DPopupControlEvents_ItemClickEventHandler ItemClick;
+        
+        public virtual extern event _DPopupControlEvents_StateChangedEventHandler StateChanged;
     }
 }

@@ -211,6 +211,82 @@ namespace XtremePropertyGrid
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		[DispId(106)]
 		public virtual extern void EndUpdate([MarshalAs(UnmanagedType.Interface)] PropertyGridUpdateContext Context);
+		[DispId(1)]
+		public virtual extern bool ToolBarVisible { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(2)]
+		public virtual extern bool HelpVisible { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(3)]
+		public virtual extern PropertySort PropertySort { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(4)]
+		[ComAliasName("stdole.OLE_COLOR")]
+		public virtual extern uint HelpBackColor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(5)]
+		[ComAliasName("stdole.OLE_COLOR")]
+		public virtual extern uint HelpForeColor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(6)]
+		[ComAliasName("stdole.OLE_COLOR")]
+		public virtual extern uint ViewBackColor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(7)]
+		[ComAliasName("stdole.OLE_COLOR")]
+		public virtual extern uint ViewForeColor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(8)]
+		[ComAliasName("stdole.OLE_COLOR")]
+		public virtual extern uint LineColor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(10)]
+		[ComAliasName("stdole.OLE_COLOR")]
+		public virtual extern uint ViewCategoryForeColor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(14)]
+		[ComAliasName("stdole.OLE_COLOR")]
+		public virtual extern uint ViewReadOnlyForeColor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(11)]
+		public virtual extern XTPPropertyGridVisualTheme VisualTheme { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(12)]
+		public virtual extern int HelpHeight { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(13)]
+		public virtual extern double SplitterPos { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(15)]
+		public virtual extern int VerbsHeight { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(16)]
+		public virtual extern bool NavigateItems { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(17)]
+		public virtual extern bool HighlightChangedItems { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(18)]
+		public virtual extern bool VariableItemsHeight { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(-515)]
+		[ComAliasName("stdole.OLE_HANDLE")]
+		public virtual extern int hWnd { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(-514)]
+		public virtual extern bool Enabled { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(-512)]
+		public virtual extern stdole.StdFont Font { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [param: MarshalAs(UnmanagedType.Interface)] set; }
+		[DispId(19)]
+		public virtual extern ImageManagerIcons Icons { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [param: MarshalAs(UnmanagedType.Interface)] set; }
+		[DispId(20)]
+		public virtual extern bool RightToLeft { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(21)]
+		public virtual extern int TopIndex { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(23)]
+		public virtual extern bool VariableHelpHeight { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(24)]
+		public virtual extern bool VariableSplitterPos { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] set; }
+		[DispId(9)]
+		public virtual extern PropertyGridItems Categories { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		[DispId(102)]
+		public virtual extern PropertyGridItem Selected { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		[DispId(104)]
+		public virtual extern PropertyGridVerbs Verbs { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		public virtual extern event _DPropertyGridEvents_PropertySortChangedEventHandler PropertySortChanged;
+		public virtual extern event _DPropertyGridEvents_SelectionChangedEventHandler SelectionChanged;
+		public virtual extern event _DPropertyGridEvents_ValueChangedEventHandler ValueChanged;
+		public virtual extern event _DPropertyGridEvents_InplaceButtonDownEventHandler InplaceButtonDown;
+		public virtual extern event _DPropertyGridEvents_DblClickEventHandler DblClick;
+		public virtual extern event _DPropertyGridEvents_RClickEventHandler RClick;
+		public virtual extern event _DPropertyGridEvents_VerbClickEventHandler VerbClick;
+		public virtual extern event _DPropertyGridEvents_KeyUpEventHandler KeyUp;
+		public virtual extern event _DPropertyGridEvents_KeyDownEventHandler KeyDown;
+		public virtual extern event _DPropertyGridEvents_CancelEditEventHandler CancelEdit;
+		public virtual extern event _DPropertyGridEvents_RequestEditEventHandler RequestEdit;
+		public virtual extern event _DPropertyGridEvents_AfterEditEventHandler AfterEdit;
 	}
 	[Guid("1230F9B8-B638-4D37-815C-C132889B8982")]
 	[DefaultMember("Value")]

@@ -126,5 +126,42 @@ namespace XtremeCommandBars
 		[DispId(50)]
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		public virtual extern void AttachToWindow([ComAliasName("stdole.OLE_HANDLE")] int hWnd);
+		[DispId(5)]
+		public virtual extern XTPVisualTheme VisualTheme { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+		[DispId(29)]
+		public virtual extern ImageManagerIcons Icons { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; [MethodImpl(MethodImplOptions.InternalCall)] [param: MarshalAs(UnmanagedType.Interface)] set; }
+		[DispId(30)]
+		public virtual extern XTPScaleMode ScaleMode { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+		[DispId(46)]
+		public virtual extern bool RightToLeft { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+		[DispId(1)]
+		public virtual extern int Count { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+		[DispId(0)]
+		public virtual extern CommandBar this[int Index] { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		[DispId(4)]
+		public virtual extern CommandBar ActiveMenuBar { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		[DispId(10)]
+		public virtual extern KeyBindings KeyBindings { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		[DispId(12)]
+		public virtual extern CommandBarsOptions Options { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		[DispId(22)]
+		public virtual extern TabWorkspace TabWorkspace { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		[DispId(25)]
+		public virtual extern StatusBar StatusBar { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		[DispId(27)]
+		public virtual extern CommandBarControls DesignerControls { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		[DispId(33)]
+		public virtual extern CommandBarsGlobalSettings GlobalSettings { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		[DispId(40)]
+		public virtual extern CommandBarControl CustomizedControl { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		[DispId(42)]
+		public virtual extern ToolTipContext ToolTipContext { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		[DispId(43)]
+		public virtual extern bool TrackingMode { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+		[DispId(44)]
+		public virtual extern CommandBar FocusedCommandBar { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+		public virtual extern event _DCommandBarsEvents_ToolBarVisibleChangedEventHandler ToolBarVisibleChanged;
+		public virtual extern event _DCommandBarsEvents_TrackingModeChangedEventHandler TrackingModeChanged;
+		public virtual extern event _DCommandBarsEvents_UpdateEventHandler Update;
 	}
 }

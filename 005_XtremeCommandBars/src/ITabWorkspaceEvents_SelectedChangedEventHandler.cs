@@ -3,7 +3,6 @@ using System.Runtime.CompilerServices;
 
 namespace XtremeCommandBars
 {
-	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
 	public delegate void ITabWorkspaceEvents_SelectedChangedEventHandler([MarshalAs(UnmanagedType.Interface)] TabControlItem Item);
 }

@@ -11,6 +11,16 @@ namespace XtremeCommandBars
 	[ComImport]
 	public class ImageManagerClass : _DImageManager, ImageManager, _DImageManagerEvents_Event
 	{
+		[DispId(1)]
+		public virtual extern ImageManagerIcons Icons
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			[return: MarshalAs(UnmanagedType.Interface)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			[param: MarshalAs(UnmanagedType.Interface)]
+			set;
+		}
 		[DispId(2)]
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		public virtual extern bool IsAlphaIconsSupported();

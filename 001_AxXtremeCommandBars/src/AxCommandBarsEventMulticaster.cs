@@ -5,11 +5,11 @@ using System.Windows.Forms;
 
 namespace AxXtremeCommandBars
 {
-    public class AxCommandBarsFrameEventMulticaster:
+    public class AxCommandBarsEventMulticaster:
         XtremeCommandBars._DCommandBarsEvents
     {
-        private AxCommandBarsFrame parent;
-        public AxCommandBarsFrameEventMulticaster(AxCommandBarsFrame parent)
+        private AxCommandBars parent;
+        public AxCommandBarsEventMulticaster(AxCommandBars parent)
         {
             this.parent = parent;
         }

@@ -64,6 +64,17 @@ Public Class WizardTests
     End Sub
 
     <Fact>
+    Public Sub Step2ShowsTheDownloadErrorWhenUpdateProIsMissing()
+        Using W As New Wizard()
+            W.StartServer()
+            W.ClickButton(W.Form.btnNext)
+            W.ClickButton(W.Form.btnNext)
+            Assert.Equal("Unable to retrieve updates", W.Form.lblStatus.Text)
+            Assert.Equal("Close", W.Form.btnCancel.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Step3DownloadsExtractsAndRewritesMainPro()
         Using W As New Wizard()
             File.WriteAllText(Path.Combine(W.Root, "readme.txt"), New String("x"c, 20000))

@@ -20,12 +20,12 @@ Public Class INI
     Public Sub Save(ByVal Section As String, ByVal Key As String, ByVal Value As String)
         Dim Lines As New List(Of String)
         If IO.File.Exists(FilePath) Then Lines.AddRange(IO.File.ReadAllLines(FilePath))
-        Dim Start As Integer = FindSection(Lines.ToArray(), Section)
+        Dim Start As Integer = FindSection(Lines, Section)
         If Start < 0 Then
             Lines.Add("[" & Section & "]")
             Lines.Add(Key & "=" & Value)
         Else
-            Dim Index As Integer = FindKey(Lines.ToArray(), Start, Key)
+            Dim Index As Integer = FindKey(Lines, Start, Key)
             If Index >= 0 Then
                 Lines(Index) = Key & "=" & Value
             Else
@@ -37,12 +37,12 @@ Public Class INI
                 Lines.Insert(Last + 1, Key & "=" & Value)
             End If
         End If
-        IO.File.WriteAllLines(FilePath, Lines.ToArray())
+        IO.File.WriteAllLines(FilePath, Lines)
     End Sub
 
     'The line index of the section's header, or -1.
-    Private Function FindSection(ByVal Lines As String(), ByVal Section As String) As Integer
-        For i As Integer = 0 To Lines.Length - 1
+    Private Function FindSection(ByVal Lines As IList(Of String), ByVal Section As String) As Integer
+        For i As Integer = 0 To Lines.Count - 1
             Dim Line As String = Lines(i).Trim()
             If Line.StartsWith("[") AndAlso Line.EndsWith("]") AndAlso _
                String.Equals(Line.Substring(1, Line.Length - 2).Trim(), Section, StringComparison.OrdinalIgnoreCase) Then Return i
@@ -51,9 +51,9 @@ Public Class INI
     End Function
 
     'The line index of the key within the section that starts at Start, or -1.
-    Private Function FindKey(ByVal Lines As String(), ByVal Start As Integer, ByVal Key As String) As Integer
+    Private Function FindKey(ByVal Lines As IList(Of String), ByVal Start As Integer, ByVal Key As String) As Integer
         If Start < 0 Then Return -1
-        For i As Integer = Start + 1 To Lines.Length - 1
+        For i As Integer = Start + 1 To Lines.Count - 1
             Dim Line As String = Lines(i).Trim()
             If Line.StartsWith("[") Then Exit For
             Dim Equals As Integer = Line.IndexOf("="c)

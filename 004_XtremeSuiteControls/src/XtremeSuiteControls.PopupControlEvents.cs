@@ -96,7 +96,7 @@ namespace XtremeSuiteControls
                 try
                 {
                     Int32 count;
-                    count = this.m_aEventSinkHelpers.Count;
+                    count = (this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count;
                     Int32 index;
                     index = 0;
                     if ((0 < count))
@@ -162,7 +162,7 @@ namespace XtremeSuiteControls
                 try
                 {
                     Int32 count;
-                    count = this.m_aEventSinkHelpers.Count;
+                    count = (this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count;
                     Int32 index;
                     index = 0;
                     if ((0 < count))

@@ -120,7 +120,7 @@ namespace XtremeSuiteControls
                 try
                 {
                     Int32 count;
-                    count = this.m_aEventSinkHelpers.Count;
+                    count = (this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count;
                     Int32 index;
                     index = 0;
                     if ((0 < count))
@@ -186,7 +186,7 @@ namespace XtremeSuiteControls
                 try
                 {
                     Int32 count;
-                    count = this.m_aEventSinkHelpers.Count;
+                    count = (this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count;
                     Int32 index;
                     index = 0;
                     if ((0 < count))
@@ -252,7 +252,7 @@ namespace XtremeSuiteControls
                 try
                 {
                     Int32 count;
-                    count = this.m_aEventSinkHelpers.Count;
+                    count = (this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count;
                     Int32 index;
                     index = 0;
                     if ((0 < count))
@@ -318,7 +318,7 @@ namespace XtremeSuiteControls
                 try
                 {
                     Int32 count;
-                    count = this.m_aEventSinkHelpers.Count;
+                    count = (this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count;
                     Int32 index;
                     index = 0;
                     if ((0 < count))

@@ -153,7 +153,7 @@ namespace XtremeCommandBars
         {
             lock (this)
             {
-                int	count = m_aEventSinkHelpers.Count;
+                int	count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
                 int	index = 0;
 
                 for (index = 0; index < count; ++index)
@@ -208,7 +208,7 @@ namespace XtremeCommandBars
         {
             lock (this)
             {
-                int	count = m_aEventSinkHelpers.Count;
+                int	count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
                 int	index = 0;
 
                 for (index = 0; index < count; ++index)
@@ -263,7 +263,7 @@ namespace XtremeCommandBars
         {
             lock (this)
             {
-                int	count = m_aEventSinkHelpers.Count;
+                int	count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
                 int	index = 0;
 
                 for (index = 0; index < count; ++index)
@@ -318,7 +318,7 @@ namespace XtremeCommandBars
         {
             lock (this)
             {
-                int	count = m_aEventSinkHelpers.Count;
+                int	count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
                 int	index = 0;
 
                 for (index = 0; index < count; ++index)

@@ -46,6 +46,11 @@ namespace Wrappers.Tests
             int newItems = 0, clicks = 0;
             ITabWorkspaceEvents_NewItemEventHandler onNewItem = item => newItems++;
             ITabWorkspaceEvents_RClickEventHandler onRClick = item => clicks++;
+            // Removing a handler before any is added leaves the provider as it was.
+            provider.BeforeItemClick -= item => { };
+            provider.SelectedChanged -= item => { };
+            provider.NewItem -= onNewItem;
+            provider.RClick -= onRClick;
             provider.NewItem += onNewItem;
             provider.RClick += onRClick;
             Assert.Equal(typeof(ITabWorkspaceEvents).GUID, container.Requested);

@@ -221,24 +221,32 @@ Public Class RoundButton
         ' The state is stored before drawing so a later Paint agrees. Drawing directly shows the
         ' change without waiting for a paint message.
         Mouse1 = "Over"
-        DrawBtn(Me.CreateGraphics(), "Over")
+        Using g As Graphics = Me.CreateGraphics()
+            DrawBtn(g, "Over")
+        End Using
     End Sub
 
     Private Sub RoundButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         Mouse1 = "Down"
-        DrawBtn(Me.CreateGraphics(), "Down")
+        Using g As Graphics = Me.CreateGraphics()
+            DrawBtn(g, "Down")
+        End Using
     End Sub
 
     Private Sub RoundButton_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         ' Releasing the button returns to Up even while the pointer is still over it. Over returns
         ' only on the next MouseEnter.
         Mouse1 = "Up"
-        DrawBtn(Me.CreateGraphics(), "Up")
+        Using g As Graphics = Me.CreateGraphics()
+            DrawBtn(g, "Up")
+        End Using
     End Sub
 
     Private Sub RoundButton_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseLeave
         Mouse1 = "Up"
-        DrawBtn(Me.CreateGraphics(), "Up")
+        Using g As Graphics = Me.CreateGraphics()
+            DrawBtn(g, "Up")
+        End Using
     End Sub
 
 
@@ -251,59 +259,67 @@ Public Class RoundButton
         ' showed before.
         Try
             'DECLARING NECESSARY GRAPHICS EQUIPMENTS LIKE BITMAP,GRAPHICS,ETC.
-            Dim bmp As New Bitmap(Me.Width, Me.Height)
-            'BITMAP WITH WIDTH OF FORM
-            Dim g As Graphics = Graphics.FromImage(bmp)
-            'GRAPHICS
-            Dim r1 As New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
-            'RECTANGLE TO BE OF HELP WHEN ENLARGING PAINTING BRUSH
-            Dim TextSize As Drawing.SizeF
-            'THIS IS FOR CENTRING TEXT AND SO THIS IS ESSENTIAL
-            Dim Twidth As Single, Theight As Single
-            'THE PLACES WHERE TEXT IS TO BE PLACED ON THE FORM
-            'CENTRING TEXT
-            TextSize = g.MeasureString(Text, Me.Font)
-            ' The minus 1 here and the plus 1 in DrawString cancel out. With width 72 and text 20
-            ' wide, Twidth is 25 and the text starts at 26.
-            Twidth = CSng(((Me.Width - TextSize.Width) / 2)) - 1
-            Theight = CSng(((Me.Height - TextSize.Height) / 2))
-            'SMOOTH GRAPHICS
-            g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
-            'BUTTON DRAWING AND TEXT DRAWING
-            If Me.Enabled = False Then
-                'DRAWING BLANK BUTTON
-                g.FillPolygon(New SolidBrush(DisBackClr), p)
-                g.DrawPolygon(New Pen(DisLineClr), p)
-                'DRAWING TEXT IN THAT BUTTON
-                g.DrawString(Txt, Me.Font, New SolidBrush(DisForeClr), (Twidth + 1), Theight)
-            Else
-                ' Type must match these labels exactly, with the same letter case.
-                Select Case Type
-                    Case "Up"
+            Using bmp As New Bitmap(Me.Width, Me.Height), g As Graphics = Graphics.FromImage(bmp)
+                'BITMAP WITH WIDTH OF FORM
+                'GRAPHICS
+                Dim r1 As New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
+                'RECTANGLE TO BE OF HELP WHEN ENLARGING PAINTING BRUSH
+                Dim TextSize As Drawing.SizeF
+                'THIS IS FOR CENTRING TEXT AND SO THIS IS ESSENTIAL
+                Dim Twidth As Single, Theight As Single
+                'THE PLACES WHERE TEXT IS TO BE PLACED ON THE FORM
+                'CENTRING TEXT
+                TextSize = g.MeasureString(Text, Me.Font)
+                ' The minus 1 here and the plus 1 in DrawString cancel out. With width 72 and text 20
+                ' wide, Twidth is 25 and the text starts at 26.
+                Twidth = CSng(((Me.Width - TextSize.Width) / 2)) - 1
+                Theight = CSng(((Me.Height - TextSize.Height) / 2))
+                'SMOOTH GRAPHICS
+                g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+                'BUTTON DRAWING AND TEXT DRAWING
+                If Me.Enabled = False Then
+                    Using Back As New SolidBrush(DisBackClr), Line As New Pen(DisLineClr), Fore As New SolidBrush(DisForeClr)
                         'DRAWING BLANK BUTTON
-                        g.FillPolygon(New SolidBrush(UpBackClr), p)
-                        g.DrawPolygon(New Pen(UpLineClr), p)
+                        g.FillPolygon(Back, p)
+                        g.DrawPolygon(Line, p)
                         'DRAWING TEXT IN THAT BUTTON
-                        g.DrawString(Txt, Me.Font, New SolidBrush(UpForeClr), (Twidth + 1), Theight)
-                    Case "Over"
-                        'DRAWING BLANK BUTTON
-                        g.FillPolygon(New Drawing2D.LinearGradientBrush(r1, OverBackClr1, OverBackClr2, Drawing2D.LinearGradientMode.Vertical), p)
-                        g.DrawPolygon(New Pen(OverLineClr), p)
-                        'DRAWING TEXT IN THAT BUTTON
-                        g.DrawString(Txt, Me.Font, New SolidBrush(OverForeClr), (Twidth + 1), Theight)
-                    Case "Down"
-                        'DRAWING BLANK BUTTON
-                        g.FillPolygon(New Drawing2D.LinearGradientBrush(r1, DownBackClr1, DownBackClr2, Drawing2D.LinearGradientMode.Vertical), p)
-                        g.DrawPolygon(New Pen(DownLineClr), p)
-                        'DRAWING TEXT IN THAT BUTTON
-                        g.DrawString(Txt, Me.Font, New SolidBrush(DownForeClr), (Twidth + 1), (Theight + 2))
-                End Select
-            End If
-            'ERROR CHECKING DONE TO AVOID ERRRS RAISED FROM INPROGRESS FORM DRAWING
-            Dim i As Integer
-            i = 1
-            'NOW FINALLY DRAWING ONTO CONTROL
-            g2.DrawImage(bmp, 0, 0)
+                        g.DrawString(Txt, Me.Font, Fore, (Twidth + 1), Theight)
+                    End Using
+                Else
+                    ' Type must match these labels exactly, with the same letter case.
+                    Select Case Type
+                        Case "Up"
+                            Using Back As New SolidBrush(UpBackClr), Line As New Pen(UpLineClr), Fore As New SolidBrush(UpForeClr)
+                                'DRAWING BLANK BUTTON
+                                g.FillPolygon(Back, p)
+                                g.DrawPolygon(Line, p)
+                                'DRAWING TEXT IN THAT BUTTON
+                                g.DrawString(Txt, Me.Font, Fore, (Twidth + 1), Theight)
+                            End Using
+                        Case "Over"
+                            Using Back As New Drawing2D.LinearGradientBrush(r1, OverBackClr1, OverBackClr2, Drawing2D.LinearGradientMode.Vertical), Line As New Pen(OverLineClr), Fore As New SolidBrush(OverForeClr)
+                                'DRAWING BLANK BUTTON
+                                g.FillPolygon(Back, p)
+                                g.DrawPolygon(Line, p)
+                                'DRAWING TEXT IN THAT BUTTON
+                                g.DrawString(Txt, Me.Font, Fore, (Twidth + 1), Theight)
+                            End Using
+                        Case "Down"
+                            Using Back As New Drawing2D.LinearGradientBrush(r1, DownBackClr1, DownBackClr2, Drawing2D.LinearGradientMode.Vertical), Line As New Pen(DownLineClr), Fore As New SolidBrush(DownForeClr)
+                                'DRAWING BLANK BUTTON
+                                g.FillPolygon(Back, p)
+                                g.DrawPolygon(Line, p)
+                                'DRAWING TEXT IN THAT BUTTON
+                                g.DrawString(Txt, Me.Font, Fore, (Twidth + 1), (Theight + 2))
+                            End Using
+                    End Select
+                End If
+                'ERROR CHECKING DONE TO AVOID ERRRS RAISED FROM INPROGRESS FORM DRAWING
+                Dim i As Integer
+                i = 1
+                'NOW FINALLY DRAWING ONTO CONTROL
+                g2.DrawImage(bmp, 0, 0)
+            End Using
         Catch
         End Try
     End Sub

@@ -89,7 +89,9 @@ Public Class RoundProgress
             End If
             ' Draws straight onto the control's surface at once instead of waiting for the next
             ' Paint.
-            PaintBar(Me.CreateGraphics)
+            Using g As Graphics = Me.CreateGraphics
+                PaintBar(g)
+            End Using
         End Set
     End Property
 
@@ -107,7 +109,9 @@ Public Class RoundProgress
             Else
                 Mx = 0
             End If
-            PaintBar(Me.CreateGraphics)
+            Using g As Graphics = Me.CreateGraphics
+                PaintBar(g)
+            End Using
         End Set
     End Property
 
@@ -143,52 +147,58 @@ Public Class RoundProgress
 
             ' A zero width or height makes the Bitmap constructor throw, and the outer Catch then
             ' leaves the control undrawn.
-            Dim bmp As New Bitmap(Me.Width, Me.Height)
-            Dim g As Graphics = Graphics.FromImage(bmp)
-            Dim sz As SizeF = g.MeasureString(Me.Text, Me.Font)
+            Using bmp As New Bitmap(Me.Width, Me.Height), g As Graphics = Graphics.FromImage(bmp)
+                Dim sz As SizeF = g.MeasureString(Me.Text, Me.Font)
 
-            Dim x1 As Single = (Me.Width - sz.Width) / 2 - 1
-            Dim y1 As Single = (Me.Height - sz.Height) / 2
+                Dim x1 As Single = (Me.Width - sz.Width) / 2 - 1
+                Dim y1 As Single = (Me.Height - sz.Height) / 2
 
-            Dim Xsize As Integer = clsMain.GetPercent(Vlu, Max, Me.Width)
+                Dim Xsize As Integer = clsMain.GetPercent(Vlu, Max, Me.Width)
 
-            Dim rect As New Rectangle(0, 0, Xsize, Me.Height)
+                Dim rect As New Rectangle(0, 0, Xsize, Me.Height)
 
-            ' Rebuilt on every paint because the size may have changed since Load.
-            p(0) = New Point(0, 4)
-            p(1) = New Point(4, 0)
-            p(2) = New Point(Me.Width - 5, 0)
-            p(3) = New Point(Me.Width - 1, 4)
-            p(4) = New Point(Me.Width - 1, Me.Height - 5)
-            p(5) = New Point(Me.Width - 5, Me.Height - 1)
-            p(6) = New Point(4, Me.Height - 1)
-            p(7) = New Point(0, Me.Height - 5)
-            p(8) = New Point(0, 4)
-            g.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
+                ' Rebuilt on every paint because the size may have changed since Load.
+                p(0) = New Point(0, 4)
+                p(1) = New Point(4, 0)
+                p(2) = New Point(Me.Width - 5, 0)
+                p(3) = New Point(Me.Width - 1, 4)
+                p(4) = New Point(Me.Width - 1, Me.Height - 5)
+                p(5) = New Point(Me.Width - 5, Me.Height - 1)
+                p(6) = New Point(4, Me.Height - 1)
+                p(7) = New Point(0, Me.Height - 5)
+                p(8) = New Point(0, 4)
+                g.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
 
-            g.FillPolygon(New System.Drawing.SolidBrush(BackClr1), p)
+                Using Back As New System.Drawing.SolidBrush(BackClr1)
+                    g.FillPolygon(Back, p)
+                End Using
 
-            ' Same outline, with Xsize as the right edge.
-            p2(0) = New Point(0, 4)
-            p2(1) = New Point(4, 0)
-            p2(2) = New Point(Xsize - 5, 0)
-            p2(3) = New Point(Xsize - 1, 4)
-            p2(4) = New Point(Xsize - 1, Me.Height - 5)
-            p2(5) = New Point(Xsize - 5, Me.Height - 1)
-            p2(6) = New Point(4, Me.Height - 1)
-            p2(7) = New Point(0, Me.Height - 5)
-            p2(8) = New Point(0, 4)
+                ' Same outline, with Xsize as the right edge.
+                p2(0) = New Point(0, 4)
+                p2(1) = New Point(4, 0)
+                p2(2) = New Point(Xsize - 5, 0)
+                p2(3) = New Point(Xsize - 1, 4)
+                p2(4) = New Point(Xsize - 1, Me.Height - 5)
+                p2(5) = New Point(Xsize - 5, Me.Height - 1)
+                p2(6) = New Point(4, Me.Height - 1)
+                p2(7) = New Point(0, Me.Height - 5)
+                p2(8) = New Point(0, 4)
 
-            Try
-                ' The gradient brush throws on a zero-width rectangle, as at Value 0. This Catch
-                ' skips only the fill, so the border still draws.
-                g.FillPolygon(New Drawing2D.LinearGradientBrush(rect, BackClr2, BackClr3, Drawing2D.LinearGradientMode.Horizontal), p2)
-            Catch
-            End Try
+                Try
+                    ' The gradient brush throws on a zero-width rectangle, as at Value 0. This Catch
+                    ' skips only the fill, so the border still draws.
+                    Using Fill As New Drawing2D.LinearGradientBrush(rect, BackClr2, BackClr3, Drawing2D.LinearGradientMode.Horizontal)
+                        g.FillPolygon(Fill, p2)
+                    End Using
+                Catch
+                End Try
 
-            ' Drawn after the fill so the border stays on top.
-            g.DrawPolygon(New System.Drawing.Pen(LineClr), p)
-            g2.DrawImage(bmp, 0, 0)
+                ' Drawn after the fill so the border stays on top.
+                Using Line As New System.Drawing.Pen(LineClr)
+                    g.DrawPolygon(Line, p)
+                End Using
+                g2.DrawImage(bmp, 0, 0)
+            End Using
         Catch
         End Try
 

@@ -69,7 +69,9 @@ Public Class RoundTextBox
                 p(8) = New Point(0, 4)
 
                 ' Only the outline is drawn, and the inside is left to BackColor and Text1.
-                .DrawPolygon(New System.Drawing.Pen(LineClr), p)
+                Using Line As New System.Drawing.Pen(LineClr)
+                    .DrawPolygon(Line, p)
+                End Using
             End With
             Me.ResumeLayout()
         Catch

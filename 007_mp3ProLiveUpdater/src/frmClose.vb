@@ -12,7 +12,7 @@ Public Class frmClose
     Private Sub frmClose_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         ' The form has no border, so this draws a one-pixel gray outline; subtracting 1 keeps the
         ' right and bottom edges visible.
-        e.Graphics.DrawRectangle(New Pen(Color.Gray), 0, 0, Me.Width - 1, Me.Height - 1)
+        e.Graphics.DrawRectangle(Pens.Gray, 0, 0, Me.Width - 1, Me.Height - 1)
     End Sub
 
     Private Sub btnYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYes.Click

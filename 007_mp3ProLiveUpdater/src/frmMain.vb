@@ -74,7 +74,7 @@ Public Class frmMain
     Private Sub frmMain_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
             With e.Graphics
-                .DrawRectangle(New Pen(Color.Gray), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+                .DrawRectangle(Pens.Gray, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
             End With
         Catch
         End Try
@@ -86,16 +86,18 @@ Public Class frmMain
             G.SmoothingMode = Drawing2D.SmoothingMode.HighSpeed
             G.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
             Dim R As New Rectangle(0, 0, Me.Width, Caption.Height)
-            G.FillRectangle(New Drawing2D.LinearGradientBrush(R, Color.DarkGray, Caption.BackColor, Drawing2D.LinearGradientMode.Horizontal), R)
+            Using Fill As New Drawing2D.LinearGradientBrush(R, Color.DarkGray, Caption.BackColor, Drawing2D.LinearGradientMode.Horizontal)
+                G.FillRectangle(Fill, R)
+            End Using
             R = New Rectangle(0, 0, Me.Width - 1, Caption.Height - 1)
-            G.DrawRectangle(New Pen(Color.Gray), R)
+            G.DrawRectangle(Pens.Gray, R)
             G.DrawImage(ImageList1.Images(0), 4, 4)
-            G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, New SolidBrush(Color.DimGray), 22, 4)
-            G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, New SolidBrush(Color.DimGray), 22, 6)
-            G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, New SolidBrush(Color.Gray), 22, 7)
-            G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, New SolidBrush(Color.DimGray), 21, 5)
-            G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, New SolidBrush(Color.DimGray), 23, 5)
-            G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, New SolidBrush(Color.White), 22, 5)
+            G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, Brushes.DimGray, 22, 4)
+            G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, Brushes.DimGray, 22, 6)
+            G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, Brushes.Gray, 22, 7)
+            G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, Brushes.DimGray, 21, 5)
+            G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, Brushes.DimGray, 23, 5)
+            G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, Brushes.White, 22, 5)
             G = Nothing
         Catch
         End Try
@@ -115,7 +117,7 @@ Public Class frmMain
 
     Private Sub Dragger_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Dragger.Paint
         Try
-            Dim DragPen As Pen = New Pen(Color.Silver)
+            Dim DragPen As Pen = Pens.Silver
             With e.Graphics
                 .DrawLine(DragPen, 2, Dragger.Height - 3, Dragger.Width - 3, 2)
                 .DrawLine(DragPen, 2, Dragger.Height - 4, Dragger.Width - 4, 2)
@@ -200,7 +202,7 @@ Public Class frmMain
                             Wait(1000)
                             System.Windows.Forms.Application.DoEvents()
                             LoadAryLst(al, path)
-                            If CInt(Replace(al.Item(0), ".", "")) > CInt(Replace(Beta, ".", "")) Then
+                            If New Version(al.Item(0)) > New Version(Beta) Then
                                 'more recent version available!!
                                 Beep()
                                 lblTitle.Text = "m.p3 Pro Live Update (Step 2 complete!)"
@@ -245,9 +247,10 @@ Public Class frmMain
                     For i As Integer = 1 To al.Count - 1
                         If InStr(al.Item(i), "//") = 0 Then
                             Dim Fields As String() = Split(al.Item(i), "|")
+                            If Fields(0).IndexOfAny("\/:*?""<>".ToCharArray()) >= 0 Then Throw New IO.IOException("Not a plain file name: " & Fields(0)) 'keeps the file inside its folder
                             If Fields(2) <> "0" OrElse IO.File.Exists(Fields(1) & "\" & Fields(0)) = False Then 'file gets downloaded
                                 AllBytes = FTP.GetFileSize(Fields(0))
-                                lblStatus.Text = "Downloading file " & i & " of " & al.Count - 2 & ": " & Fields(0) & " (" & Format(AllBytes / 1024, "###,###,##0") & " KB)..."
+                                lblStatus.Text = "Downloading file " & i & " of " & al.Count - 1 & ": " & Fields(0) & " (" & Format(AllBytes / 1024, "###,###,##0") & " KB)..."
                                 Progress1.Max = al.Count - 1 : Progress1.Value = i
                                 System.Windows.Forms.Application.DoEvents()
                                 FTP.DownloadFile(Fields(0), Fields(1) & "\" & Fields(0))
@@ -258,13 +261,16 @@ Public Class frmMain
                                     Dim zip As New DWDZip.DWDZipFile
                                     zip.FilePath = Fields(1) & "\" & Fields(0)
                                     zip.Open(False)
-                                    zip.ExtractAllTo(Fields(1))
-                                    zip.Close()
+                                    Try
+                                        zip.ExtractAllTo(Fields(1))
+                                    Finally
+                                        zip.Close()
+                                    End Try
                                 End If
                                 If Fields(4) = "1" Then 'register
                                     lblStatus.Text = "Registering components..."
                                     System.Windows.Forms.Application.DoEvents()
-                                    Shell("C:\WINDOWS\system32\regsvr32 /s ""C:\WINDOWS\system32\" & Fields(0) & """", AppWinStyle.MinimizedNoFocus)
+                                    Process.Start(New ProcessStartInfo("C:\WINDOWS\system32\regsvr32", "/s ""C:\WINDOWS\system32\" & Fields(0) & """") With {.WindowStyle = ProcessWindowStyle.Minimized})
                                     Wait(1000)
                                 End If
                                 System.Windows.Forms.Application.DoEvents()

@@ -10,10 +10,13 @@ Public Class DWDZipFile
         Archive = IO.Compression.ZipFile.Open(FilePath, If(CreateNew, IO.Compression.ZipArchiveMode.Create, IO.Compression.ZipArchiveMode.Read))
     End Sub
 
-    'Extracts every entry below Folder, replacing files that are there.
+    'Extracts every entry below Folder, replacing files that are there; an entry whose path leads
+    'out of Folder stops the extraction with an IOException.
     Public Sub ExtractAllTo(ByVal Folder As String)
+        Dim Root As String = IO.Path.GetFullPath(Folder).TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
         For Each Entry As IO.Compression.ZipArchiveEntry In Archive.Entries
-            Dim Target As String = IO.Path.Combine(Folder, Entry.FullName)
+            Dim Target As String = IO.Path.GetFullPath(IO.Path.Combine(Folder, Entry.FullName))
+            If Not Target.StartsWith(Root, StringComparison.Ordinal) Then Throw New IO.IOException("The entry " & Entry.FullName & " lies outside " & Folder)
             If Entry.Name = "" Then
                 IO.Directory.CreateDirectory(Target)
             Else

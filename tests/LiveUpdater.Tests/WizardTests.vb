@@ -29,14 +29,16 @@ Public Class WizardTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub Step2OffersTheDownloadOfANewerVersion()
-        Using W As New Wizard()
-            File.WriteAllText(Path.Combine(W.Root, "Update.pro"), "1.0.1" & vbCrLf)
+    <Theory>
+    <InlineData("1.0.0", "1.0.1")>
+    <InlineData("1.9.9", "2.0")>
+    Public Sub Step2OffersTheDownloadOfANewerVersion(ByVal Beta As String, ByVal Newest As String)
+        Using W As New Wizard(Beta)
+            File.WriteAllText(Path.Combine(W.Root, "Update.pro"), Newest & vbCrLf)
             W.StartServer()
             W.ClickButton(W.Form.btnNext)
             W.ClickButton(W.Form.btnNext)
-            Assert.Equal("Updates available! Version: 1.0.1", W.Form.lblStatus.Text)
+            Assert.Equal("Updates available! Version: " & Newest, W.Form.lblStatus.Text)
             Assert.Equal("Download!", W.Form.btnNext.Text)
         End Using
     End Sub
@@ -96,6 +98,27 @@ Public Class WizardTests
             Assert.Equal("Dave", Settings.Read("Configuration Settings", "User", ""))
             Assert.Equal("", Settings.Read("Configuration Settings", "Location", "unset"))
             Assert.True(W.Form.btnLaunch.Visible)
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData("../escaped.txt|{0}/Config|1|0|0", "escaped.txt")>
+    <InlineData("pack.zip|{0}/Config|1|1|0", "outside.txt")>
+    Public Sub Step3KeepsEachFileInsideItsFolder(ByVal Line As String, ByVal Escaped As String)
+        Using W As New Wizard()
+            File.WriteAllText(Path.Combine(W.Root, "escaped.txt"), "x")
+            Using Zip As ZipArchive = ZipFile.Open(Path.Combine(W.Root, "pack.zip"), ZipArchiveMode.Create)
+                Using Writer As New StreamWriter(Zip.CreateEntry("../outside.txt").Open())
+                    Writer.Write("x")
+                End Using
+            End Using
+            File.WriteAllLines(Path.Combine(W.Root, "Update.pro"), New String() {"1.0.1", String.Format(Line, W.AppFolder)})
+            W.StartServer()
+            For i As Integer = 1 To 3
+                W.ClickButton(W.Form.btnNext)
+            Next
+            Assert.Equal("Unable to download updates", W.Form.lblStatus.Text)
+            Assert.False(File.Exists(Path.Combine(W.AppFolder, Escaped)))
         End Using
     End Sub
 

@@ -15,17 +15,17 @@ namespace AxXtremePropertyGrid {
         private XtremePropertyGrid._DPropertyGrid ocx;
         private AxPropertyGridEventMulticaster eventMulticaster;
         private ConnectionPointCookie cookie;
-        private _DPropertyGridEvents_AfterEditEventHandler _DPropertyGridEvents_AfterEditEvent;
-        private _DPropertyGridEvents_RequestEditEventHandler _DPropertyGridEvents_RequestEditEvent;
-        private _DPropertyGridEvents_CancelEditEventHandler _DPropertyGridEvents_CancelEditEvent;
-        private _DPropertyGridEvents_KeyDownEventHandler _DPropertyGridEvents_KeyDownEvent;
-        private _DPropertyGridEvents_KeyUpEventHandler _DPropertyGridEvents_KeyUpEvent;
-        private _DPropertyGridEvents_VerbClickEventHandler _DPropertyGridEvents_VerbClickEvent;
-        private _DPropertyGridEvents_RClickEventHandler _DPropertyGridEvents_RClickEvent;
-        private _DPropertyGridEvents_DblClickEventHandler _DPropertyGridEvents_DblClickEvent;
-        private _DPropertyGridEvents_InplaceButtonDownEventHandler _DPropertyGridEvents_InplaceButtonDownEvent;
-        private _DPropertyGridEvents_ValueChangedEventHandler _DPropertyGridEvents_ValueChangedEvent;
-        private _DPropertyGridEvents_SelectionChangedEventHandler _DPropertyGridEvents_SelectionChangedEvent;
+        private _DPropertyGridEvents_AfterEditEventHandler AfterEditEvent;
+        private _DPropertyGridEvents_RequestEditEventHandler RequestEditEvent;
+        private _DPropertyGridEvents_CancelEditEventHandler CancelEditEvent;
+        private _DPropertyGridEvents_KeyDownEventHandler KeyDownEventEvent;
+        private _DPropertyGridEvents_KeyUpEventHandler KeyUpEventEvent;
+        private _DPropertyGridEvents_VerbClickEventHandler VerbClickEvent;
+        private _DPropertyGridEvents_RClickEventHandler RClickEvent;
+        private _DPropertyGridEvents_DblClickEventHandler DblClickEvent;
+        private _DPropertyGridEvents_InplaceButtonDownEventHandler InplaceButtonDownEvent;
+        private _DPropertyGridEvents_ValueChangedEventHandler ValueChangedEvent;
+        private _DPropertyGridEvents_SelectionChangedEventHandler SelectionChangedEvent;
         private EventHandler PropertySortChangedEvent;
 
         public AxPropertyGrid() : 
@@ -596,121 +596,121 @@ namespace AxXtremePropertyGrid {
         public event _DPropertyGridEvents_AfterEditEventHandler AfterEdit {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this._DPropertyGridEvents_AfterEditEvent += value;
+                this.AfterEditEvent += value;
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this._DPropertyGridEvents_AfterEditEvent -= value;
+                this.AfterEditEvent -= value;
             }
         }
 
         public event _DPropertyGridEvents_RequestEditEventHandler RequestEdit {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this._DPropertyGridEvents_RequestEditEvent += value;
+                this.RequestEditEvent += value;
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this._DPropertyGridEvents_RequestEditEvent -= value;
+                this.RequestEditEvent -= value;
             }
         }
         
         public event _DPropertyGridEvents_CancelEditEventHandler CancelEdit {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this._DPropertyGridEvents_CancelEditEvent += value;
+                this.CancelEditEvent += value;
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this._DPropertyGridEvents_CancelEditEvent -= value;
+                this.CancelEditEvent -= value;
             }
         }
 
         public event _DPropertyGridEvents_KeyDownEventHandler KeyDownEvent {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this._DPropertyGridEvents_KeyDownEvent += value;
+                this.KeyDownEventEvent += value;
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this._DPropertyGridEvents_KeyDownEvent -= value;
+                this.KeyDownEventEvent -= value;
             }
         }
 
         public event _DPropertyGridEvents_KeyUpEventHandler KeyUpEvent {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this._DPropertyGridEvents_KeyUpEvent += value;
+                this.KeyUpEventEvent += value;
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this._DPropertyGridEvents_KeyUpEvent -= value;
+                this.KeyUpEventEvent -= value;
             }
         }
 
         public event _DPropertyGridEvents_VerbClickEventHandler VerbClick {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this._DPropertyGridEvents_VerbClickEvent += value;
+                this.VerbClickEvent += value;
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this._DPropertyGridEvents_VerbClickEvent -= value;
+                this.VerbClickEvent -= value;
             }
         }
         
         public event _DPropertyGridEvents_RClickEventHandler RClick {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this._DPropertyGridEvents_RClickEvent += value;
+                this.RClickEvent += value;
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this._DPropertyGridEvents_RClickEvent -= value;
+                this.RClickEvent -= value;
             }
         }
         
         public event _DPropertyGridEvents_DblClickEventHandler DblClick {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this._DPropertyGridEvents_DblClickEvent += value;
+                this.DblClickEvent += value;
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this._DPropertyGridEvents_DblClickEvent -= value;
+                this.DblClickEvent -= value;
             }
         }
         
         public event _DPropertyGridEvents_InplaceButtonDownEventHandler InplaceButtonDown {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this._DPropertyGridEvents_InplaceButtonDownEvent += value;
+                this.InplaceButtonDownEvent += value;
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this._DPropertyGridEvents_InplaceButtonDownEvent -= value;
+                this.InplaceButtonDownEvent -= value;
             }
         }
 
         public event _DPropertyGridEvents_ValueChangedEventHandler ValueChanged {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this._DPropertyGridEvents_ValueChangedEvent += value;
+                this.ValueChangedEvent += value;
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this._DPropertyGridEvents_ValueChangedEvent -= value;
+                this.ValueChangedEvent -= value;
             }
         }
         
         public event _DPropertyGridEvents_SelectionChangedEventHandler SelectionChanged {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this._DPropertyGridEvents_SelectionChangedEvent += value;
+                this.SelectionChangedEvent += value;
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this._DPropertyGridEvents_SelectionChangedEvent -= value;
+                this.SelectionChangedEvent -= value;
             }
         }
 
@@ -812,68 +812,68 @@ namespace AxXtremePropertyGrid {
         }
         
         internal void RaiseOnAfterEdit(object sender, _DPropertyGridEvents_AfterEditEvent e) {
-            if ((this._DPropertyGridEvents_AfterEditEvent != null)) {
-                this._DPropertyGridEvents_AfterEditEvent(sender, e);
+            if ((this.AfterEditEvent != null)) {
+                this.AfterEditEvent(sender, e);
             }
         }
         
         internal void RaiseOnRequestEdit(object sender, _DPropertyGridEvents_RequestEditEvent e) {
-            if ((this._DPropertyGridEvents_RequestEditEvent != null)) {
-                this._DPropertyGridEvents_RequestEditEvent(sender, e);
+            if ((this.RequestEditEvent != null)) {
+                this.RequestEditEvent(sender, e);
             }
         }
         
         internal void RaiseOnCancelEdit(object sender, _DPropertyGridEvents_CancelEditEvent e) {
-            if ((this._DPropertyGridEvents_CancelEditEvent != null)) {
-                this._DPropertyGridEvents_CancelEditEvent(sender, e);
+            if ((this.CancelEditEvent != null)) {
+                this.CancelEditEvent(sender, e);
             }
         }
         
         internal void RaiseOnKeyDownEvent(object sender, _DPropertyGridEvents_KeyDownEvent e) {
-            if ((this._DPropertyGridEvents_KeyDownEvent != null)) {
-                this._DPropertyGridEvents_KeyDownEvent(sender, e);
+            if ((this.KeyDownEventEvent != null)) {
+                this.KeyDownEventEvent(sender, e);
             }
         }
         
         internal void RaiseOnKeyUpEvent(object sender, _DPropertyGridEvents_KeyUpEvent e) {
-            if ((this._DPropertyGridEvents_KeyUpEvent != null)) {
-                this._DPropertyGridEvents_KeyUpEvent(sender, e);
+            if ((this.KeyUpEventEvent != null)) {
+                this.KeyUpEventEvent(sender, e);
             }
         }
         
         internal void RaiseOnVerbClick(object sender, _DPropertyGridEvents_VerbClickEvent e) {
-            if ((this._DPropertyGridEvents_VerbClickEvent != null)) {
-                this._DPropertyGridEvents_VerbClickEvent(sender, e);
+            if ((this.VerbClickEvent != null)) {
+                this.VerbClickEvent(sender, e);
             }
         }
         
         internal void RaiseOnRClick(object sender, _DPropertyGridEvents_RClickEvent e) {
-            if ((this._DPropertyGridEvents_RClickEvent != null)) {
-                this._DPropertyGridEvents_RClickEvent(sender, e);
+            if ((this.RClickEvent != null)) {
+                this.RClickEvent(sender, e);
             }
         }
         
         internal void RaiseOnDblClick(object sender, _DPropertyGridEvents_DblClickEvent e) {
-            if ((this._DPropertyGridEvents_DblClickEvent != null)) {
-                this._DPropertyGridEvents_DblClickEvent(sender, e);
+            if ((this.DblClickEvent != null)) {
+                this.DblClickEvent(sender, e);
             }
         }
         
         internal void RaiseOnInplaceButtonDown(object sender, _DPropertyGridEvents_InplaceButtonDownEvent e) {
-            if ((this._DPropertyGridEvents_InplaceButtonDownEvent != null)) {
-                this._DPropertyGridEvents_InplaceButtonDownEvent(sender, e);
+            if ((this.InplaceButtonDownEvent != null)) {
+                this.InplaceButtonDownEvent(sender, e);
             }
         }
         
         internal void RaiseOnValueChanged(object sender, _DPropertyGridEvents_ValueChangedEvent e) {
-            if ((this._DPropertyGridEvents_ValueChangedEvent != null)) {
-                this._DPropertyGridEvents_ValueChangedEvent(sender, e);
+            if ((this.ValueChangedEvent != null)) {
+                this.ValueChangedEvent(sender, e);
             }
         }
         
         internal void RaiseOnSelectionChanged(object sender, _DPropertyGridEvents_SelectionChangedEvent e) {
-            if ((this._DPropertyGridEvents_SelectionChangedEvent != null)) {
-                this._DPropertyGridEvents_SelectionChangedEvent(sender, e);
+            if ((this.SelectionChangedEvent != null)) {
+                this.SelectionChangedEvent(sender, e);
             }
         }
         

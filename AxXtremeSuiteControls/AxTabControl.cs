@@ -314,10 +314,6 @@ namespace AxXtremeSuiteControls
 		public virtual void GetClientRect(out int left, out int top, out int right, out int bottom)
 		{
 			if(ocx == null)throw new AxHost.InvalidActiveXStateException("GetClientRect", AxHost.ActiveXInvokeKind.MethodInvoke);
-			left = 0;
-			top = 0;
-			right = 0;
-			bottom = 0;
 			ocx.GetClientRect(out left, out top, out right, out bottom);
 		}
 

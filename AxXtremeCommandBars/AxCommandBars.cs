@@ -530,10 +530,7 @@ namespace AxXtremeCommandBars {
             object[] paramsArray = new object[2];
             paramsArray[0] = pPX;
             paramsArray[1] = System.Reflection.Missing.Value;
-            object[] temp0 = paramsArray;
-            System.Type temp1 = typeof(XtremeCommandBars._DCommandBars);
-            System.Reflection.MethodInfo temp2 = temp1.GetMethod("DoPropExchange");
-            temp2.Invoke(this.ocx, temp0);
+            typeof(XtremeCommandBars._DCommandBars).GetMethod("DoPropExchange").Invoke(this.ocx, paramsArray);
         }
         
         public virtual void DoPropExchange(XtremeCommandBars.PropExchange pPX, XtremeCommandBars.StateOptions options) {
@@ -557,11 +554,7 @@ namespace AxXtremeCommandBars {
             object[] paramsArray = new object[2];
             paramsArray[0] = profile;
             paramsArray[1] = System.Reflection.Missing.Value;
-            object[] temp0 = paramsArray;
-            System.Type temp1 = typeof(XtremeCommandBars._DCommandBars);
-            System.Reflection.MethodInfo temp2 = temp1.GetMethod("SaveStateToXMLString");
-            string temp3 = ((string)(temp2.Invoke(this.ocx, temp0)));
-            return temp3;
+            return ((string)(typeof(XtremeCommandBars._DCommandBars).GetMethod("SaveStateToXMLString").Invoke(this.ocx, paramsArray)));
         }
         
         public virtual string SaveStateToXMLString(string profile, XtremeCommandBars.StateOptions options) {
@@ -579,10 +572,7 @@ namespace AxXtremeCommandBars {
             paramsArray[0] = profile;
             paramsArray[1] = state;
             paramsArray[2] = System.Reflection.Missing.Value;
-            object[] temp0 = paramsArray;
-            System.Type temp1 = typeof(XtremeCommandBars._DCommandBars);
-            System.Reflection.MethodInfo temp2 = temp1.GetMethod("LoadStateFromXMLString");
-            temp2.Invoke(this.ocx, temp0);
+            typeof(XtremeCommandBars._DCommandBars).GetMethod("LoadStateFromXMLString").Invoke(this.ocx, paramsArray);
         }
         
         public virtual void LoadStateFromXMLString(string profile, string state, XtremeCommandBars.StateOptions options) {
@@ -706,11 +696,7 @@ namespace AxXtremeCommandBars {
             paramsArray[1] = id;
             paramsArray[2] = System.Reflection.Missing.Value;
             paramsArray[3] = System.Reflection.Missing.Value;
-            object[] temp0 = paramsArray;
-            System.Type temp1 = typeof(XtremeCommandBars._DCommandBars);
-            System.Reflection.MethodInfo temp2 = temp1.GetMethod("FindControl");
-            XtremeCommandBars.CommandBarControl temp3 = ((XtremeCommandBars.CommandBarControl)(temp2.Invoke(this.ocx, temp0)));
-            return temp3;
+            return ((XtremeCommandBars.CommandBarControl)(typeof(XtremeCommandBars._DCommandBars).GetMethod("FindControl").Invoke(this.ocx, paramsArray)));
         }
         
         public virtual XtremeCommandBars.CommandBarControl FindControl(object type, int id, object visible, object recursive) {
@@ -727,10 +713,7 @@ namespace AxXtremeCommandBars {
             object[] paramsArray = new object[2];
             paramsArray[0] = System.Reflection.Missing.Value;
             paramsArray[1] = System.Reflection.Missing.Value;
-            object[] temp0 = paramsArray;
-            System.Type temp1 = typeof(XtremeCommandBars._DCommandBars);
-            System.Reflection.MethodInfo temp2 = temp1.GetMethod("LoadDesignerBars");
-            temp2.Invoke(this.ocx, temp0);
+            typeof(XtremeCommandBars._DCommandBars).GetMethod("LoadDesignerBars").Invoke(this.ocx, paramsArray);
         }
         
         public virtual void LoadDesignerBars(object fileNameOrResource, object instance) {
@@ -748,10 +731,7 @@ namespace AxXtremeCommandBars {
             paramsArray[0] = System.Reflection.Missing.Value;
             paramsArray[1] = System.Reflection.Missing.Value;
             paramsArray[2] = section;
-            object[] temp0 = paramsArray;
-            System.Type temp1 = typeof(XtremeCommandBars._DCommandBars);
-            System.Reflection.MethodInfo temp2 = temp1.GetMethod("LoadCommandBars");
-            temp2.Invoke(this.ocx, temp0);
+            typeof(XtremeCommandBars._DCommandBars).GetMethod("LoadCommandBars").Invoke(this.ocx, paramsArray);
         }
         
         public virtual void LoadCommandBars(object registryKey, object appName, string section) {
@@ -769,10 +749,7 @@ namespace AxXtremeCommandBars {
             paramsArray[0] = System.Reflection.Missing.Value;
             paramsArray[1] = System.Reflection.Missing.Value;
             paramsArray[2] = section;
-            object[] temp0 = paramsArray;
-            System.Type temp1 = typeof(XtremeCommandBars._DCommandBars);
-            System.Reflection.MethodInfo temp2 = temp1.GetMethod("SaveCommandBars");
-            temp2.Invoke(this.ocx, temp0);
+            typeof(XtremeCommandBars._DCommandBars).GetMethod("SaveCommandBars").Invoke(this.ocx, paramsArray);
         }
         
         public virtual void SaveCommandBars(object registryKey, object appName, string section) {

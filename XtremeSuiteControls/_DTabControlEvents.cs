@@ -85,7 +85,7 @@ namespace XtremeSuiteControls
             connectionPoint = null;
             eventsGuid = new Guid(new byte[] { 167, 143, 13, 157, 220, 194, 131, 76, 136, 64, 135, 155, 60, 51, 230, 189 });
             this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(connectionPoint));
+            this.m_ConnectionPoint = connectionPoint;
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 

@@ -61,7 +61,7 @@ namespace XtremeSuiteControls
             connectionPoint = null;
             eventsGuid = new Guid(new byte[] { 8, 28, 16, 57, 135, 119, 207, 68, 173, 15, 89, 211, 210, 115, 126, 94 });
             this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(connectionPoint));
+            this.m_ConnectionPoint = connectionPoint;
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 

@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 
 namespace XtremePropertyGrid
 {
-	[TypeLibType(4096)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
 	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[DefaultMember("Value")]
 	[ComImport]
@@ -41,7 +41,7 @@ namespace XtremePropertyGrid
 	}
 	[ComImport]
 	[Guid("ABA49F02-30A2-44EC-80AB-2ED11DD3D998")]
-	[TypeLibType(4096)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
 	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	public interface IPropertyGridItems
 	{
@@ -55,14 +55,14 @@ namespace XtremePropertyGrid
 
 		[return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=1.0.5000.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		[DispId(-4)]
 
 		global::System.Collections.IEnumerator GetEnumerator();
 	}
 	[Guid("13349F02-30A2-44EC-80AB-2ED11DD3D998")]
 	[ComImport]
-	[TypeLibType(4096)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
 	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	public interface IPropertyGridVerbs
 	{
@@ -77,13 +77,13 @@ namespace XtremePropertyGrid
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		[DispId(-4)]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		[return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=1.0.5000.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
 		global::System.Collections.IEnumerator GetEnumerator();
 	}
 	[Guid("1CDB9842-AE6D-46A8-BC77-CEE7D5CE9ED7")]
 	[ComImport]
-	[TypeLibType(4096)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
 	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	public interface ImageManagerIcon
 	{
@@ -183,7 +183,7 @@ namespace XtremePropertyGrid
 		public virtual extern ImageManagerIcon GetImage(int Command, int Width);
 	}
 	[Guid("78B7C872-667B-4FE7-896B-FD17343A20BE")]
-	[TypeLibType(34)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl)]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces("XtremePropertyGrid._DPropertyGridEvents\0\0")]
 	[ComImport]
@@ -363,7 +363,7 @@ namespace XtremePropertyGrid
 		[DispId(4)]
 		public virtual extern void Clear();
 		[return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=1.0.5000.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		[DispId(-4)]
 		public virtual extern global::System.Collections.IEnumerator GetEnumerator();

@@ -162,7 +162,7 @@ namespace XtremeCommandBars
                         (ITabWorkspaceEvents_SinkHelper)(m_aEventSinkHelpers[index]);
 
                     if ((tmpSink.m_BeforeItemClickDelegate != null) &&
-                        ((Object)tmpSink.m_BeforeItemClickDelegate).Equals(subscriber))
+                        tmpSink.m_BeforeItemClickDelegate.Equals(subscriber))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -217,7 +217,7 @@ namespace XtremeCommandBars
                         (ITabWorkspaceEvents_SinkHelper)(m_aEventSinkHelpers[index]);
 
                     if ((tmpSink.m_SelectedChangedDelegate != null) &&
-                        ((Object)tmpSink.m_SelectedChangedDelegate).Equals(subscriber))
+                        tmpSink.m_SelectedChangedDelegate.Equals(subscriber))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -272,7 +272,7 @@ namespace XtremeCommandBars
                         (ITabWorkspaceEvents_SinkHelper)(m_aEventSinkHelpers[index]);
 
                     if ((tmpSink.m_NewItemDelegate != null) &&
-                        ((Object)tmpSink.m_NewItemDelegate).Equals(subscriber))
+                        tmpSink.m_NewItemDelegate.Equals(subscriber))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);
@@ -327,7 +327,7 @@ namespace XtremeCommandBars
                         (ITabWorkspaceEvents_SinkHelper)(m_aEventSinkHelpers[index]);
 
                     if ((tmpSink.m_RClickDelegate != null) &&
-                        ((Object)tmpSink.m_RClickDelegate).Equals(subscriber))
+                        tmpSink.m_RClickDelegate.Equals(subscriber))
                     {
                         m_aEventSinkHelpers.RemoveAt(index);
                         m_ConnectionPoint.Unadvise(tmpSink.m_dwCookie);

@@ -188,7 +188,7 @@ Public Class RoundButton
     ''' Paint redraws with this state. Only "Up", "Over" and "Down" match a Case in DrawBtn; any
     ''' other value leaves a blank image.
     ''' </summary>
-    Dim Mouse1 As String = "Up"
+    Dim MouseState As String = "Up"
 
     Private Sub RoundButton_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'ACTIVATE DOUBLE BUFFERING
@@ -214,20 +214,20 @@ Public Class RoundButton
     Private Sub RoundButton_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         ' Repaints use the stored state, so a button that is uncovered while hovered or pressed
         ' keeps that look.
-        DrawBtn(e.Graphics, Mouse1)
+        DrawBtn(e.Graphics, MouseState)
     End Sub
 
     Private Sub RoundButton_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseEnter
         ' The state is stored before drawing so a later Paint agrees. Drawing directly shows the
         ' change without waiting for a paint message.
-        Mouse1 = "Over"
+        MouseState = "Over"
         Using g As Graphics = Me.CreateGraphics()
             DrawBtn(g, "Over")
         End Using
     End Sub
 
     Private Sub RoundButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
-        Mouse1 = "Down"
+        MouseState = "Down"
         Using g As Graphics = Me.CreateGraphics()
             DrawBtn(g, "Down")
         End Using
@@ -236,14 +236,14 @@ Public Class RoundButton
     Private Sub RoundButton_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         ' Releasing the button returns to Up even while the pointer is still over it. Over returns
         ' only on the next MouseEnter.
-        Mouse1 = "Up"
+        MouseState = "Up"
         Using g As Graphics = Me.CreateGraphics()
             DrawBtn(g, "Up")
         End Using
     End Sub
 
     Private Sub RoundButton_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseLeave
-        Mouse1 = "Up"
+        MouseState = "Up"
         Using g As Graphics = Me.CreateGraphics()
             DrawBtn(g, "Up")
         End Using
@@ -314,9 +314,6 @@ Public Class RoundButton
                             End Using
                     End Select
                 End If
-                'ERROR CHECKING DONE TO AVOID ERRRS RAISED FROM INPROGRESS FORM DRAWING
-                Dim i As Integer
-                i = 1
                 'NOW FINALLY DRAWING ONTO CONTROL
                 g2.DrawImage(bmp, 0, 0)
             End Using

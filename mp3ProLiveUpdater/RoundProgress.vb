@@ -16,7 +16,6 @@ Public Class RoundProgress
 
     End Sub
 
-    Private Txt As String
     Private LineClr As Color = Color.White
     Private BackClr1 As Color = Color.Black
     Private BackClr2 As Color = Color.Black

@@ -15,7 +15,6 @@ Public Class RoundTextBox
         'Add any initialization after the InitializeComponent() call
     End Sub
 
-    Private Txt As String
     Private LineClr As Color = Color.White
     Dim p(8) As Point
 

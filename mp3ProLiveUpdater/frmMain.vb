@@ -33,7 +33,7 @@ Public Class frmMain
 
     Private Shared m_GlobalForm As frmMain
 
-    Private p, p2 As Point
+    Private MoveStart, ResizeStart As Point
 
     Dim FTP As New clsFTP
     Dim iStep As Integer
@@ -98,19 +98,18 @@ Public Class frmMain
             G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, Brushes.DimGray, 21, 5)
             G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, Brushes.DimGray, 23, 5)
             G.DrawString("m.p3 Pro Live Updater 4.0 - Evdavo", Me.Font, Brushes.White, 22, 5)
-            G = Nothing
         Catch
         End Try
     End Sub
 
     Private Sub Caption_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Caption.MouseDown
-        p = New Point(e.X, e.Y)
+        MoveStart = New Point(e.X, e.Y)
     End Sub
 
     Private Sub Caption_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Caption.MouseMove
         If e.Button = MouseButtons.Left Then
-            Dim X As Integer = Me.Left + (e.X - p.X)
-            Dim Y As Integer = Me.Top + (e.Y - p.Y)
+            Dim X As Integer = Me.Left + (e.X - MoveStart.X)
+            Dim Y As Integer = Me.Top + (e.Y - MoveStart.Y)
             Me.Location = New Point(X, Y)
         End If
     End Sub
@@ -131,18 +130,18 @@ Public Class frmMain
     End Sub
 
     Private Sub Dragger_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Dragger.MouseDown
-        p2 = New Point(e.X, e.Y)
+        ResizeStart = New Point(e.X, e.Y)
     End Sub
 
     Private Sub Dragger_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Dragger.MouseMove
         If e.Button = MouseButtons.Left Then
-            Dim W As Integer = Me.Width + (e.X - p2.X)
-            Dim H As Integer = Me.Height + (e.Y - p2.Y)
+            Dim W As Integer = Me.Width + (e.X - ResizeStart.X)
+            Dim H As Integer = Me.Height + (e.Y - ResizeStart.Y)
             Me.Size = New Size(W, H)
         End If
     End Sub
 
-    Dim al As New ArrayList
+    Dim UpdateList As New ArrayList
     Dim AppPath As String
 
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
@@ -201,20 +200,20 @@ Public Class frmMain
                             lblStatus.Text = "Reading file data..." : Progress1.Value = 2
                             Wait(1000)
                             System.Windows.Forms.Application.DoEvents()
-                            LoadAryLst(al, path)
-                            If New Version(al.Item(0)) > New Version(Beta) Then
+                            LoadAryLst(UpdateList, path)
+                            If New Version(UpdateList.Item(0)) > New Version(Beta) Then
                                 'more recent version available!!
                                 Beep()
                                 lblTitle.Text = "m.p3 Pro Live Update (Step 2 complete!)"
                                 lblDesc.Text = "Updates are available for m.p3 Pro! Click the Download button to continue."
-                                lblStatus.Text = "Updates available! Version: " & al.Item(0)
+                                lblStatus.Text = "Updates available! Version: " & UpdateList.Item(0)
                                 Progress1.Value = 3 : iStep = 2 'process complete
                                 btnNext.Text = "Download!"
                                 btnNext.Enabled = True : btnCancel.Enabled = True
                                 Exit Sub
                             Else
                                 lblTitle.Text = "m.p3 Pro Live Update (No updates found)"
-                                lblDesc.Text = "You have the most recent version of m.p3 Pro available (" & al.Item(0) & "), no updates could be found. Please try again later."
+                                lblDesc.Text = "You have the most recent version of m.p3 Pro available (" & UpdateList.Item(0) & "), no updates could be found. Please try again later."
                                 lblStatus.Text = "Current version up to date." : Progress1.Value = 3
                                 iStep = 20 : btnCancel.Text = "Close" : btnCancel.Enabled = True : FTP.CloseConnection()
                                 Exit Sub
@@ -244,14 +243,14 @@ Public Class frmMain
                 lblStatus.Text = "Parsing file data..." : Progress1.Value = 0
                 System.Windows.Forms.Application.DoEvents()
                 Try
-                    For i As Integer = 1 To al.Count - 1
-                        If InStr(al.Item(i), "//") = 0 Then
-                            Dim Fields As String() = Split(al.Item(i), "|")
+                    For i As Integer = 1 To UpdateList.Count - 1
+                        If InStr(UpdateList.Item(i), "//") = 0 Then
+                            Dim Fields As String() = Split(UpdateList.Item(i), "|")
                             If Fields(0).IndexOfAny("\/:*?""<>".ToCharArray()) >= 0 Then Throw New IO.IOException("Not a plain file name: " & Fields(0)) 'keeps the file inside its folder
                             If Fields(2) <> "0" OrElse IO.File.Exists(Fields(1) & "\" & Fields(0)) = False Then 'file gets downloaded
                                 AllBytes = FTP.GetFileSize(Fields(0))
-                                lblStatus.Text = "Downloading file " & i & " of " & al.Count - 1 & ": " & Fields(0) & " (" & Format(AllBytes / 1024, "###,###,##0") & " KB)..."
-                                Progress1.Max = al.Count - 1 : Progress1.Value = i
+                                lblStatus.Text = "Downloading file " & i & " of " & UpdateList.Count - 1 & ": " & Fields(0) & " (" & Format(AllBytes / 1024, "###,###,##0") & " KB)..."
+                                Progress1.Max = UpdateList.Count - 1 : Progress1.Value = i
                                 System.Windows.Forms.Application.DoEvents()
                                 FTP.DownloadFile(Fields(0), Fields(1) & "\" & Fields(0))
                                 Wait(1000)
@@ -299,11 +298,9 @@ Public Class frmMain
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Dim i As Integer
         Select Case iStep
             Case 0, 1, 2
-                Dim FCfr As New frmClose
-                i = FCfr.ShowDialog(Me) : If i = DialogResult.Yes Then System.Windows.Forms.Application.Exit()
+                If New frmClose().ShowDialog(Me) = DialogResult.Yes Then System.Windows.Forms.Application.Exit()
             Case 20
                 System.Windows.Forms.Application.Exit()
         End Select
